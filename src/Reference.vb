@@ -10,6 +10,339 @@ Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
 
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Web.Services.WebServiceBindingAttribute(Name:="ServiceSoap", [Namespace]:="http://tempuri.org/")>  _
+Public Class Service
+    Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+    
+    Public Sub New()
+        MyBase.New
+        Me.Url = "http://localhost:8080/Service.asmx"
+    End Sub
+    
+    Public Event CreateNewUserCompleted As CreateNewUserCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/CreateNewUser")>  _
+    Public Function CreateNewUser(ByVal userName As String, ByVal password As String, ByVal eMail As String) As Long
+        Return CType(Me.Invoke("CreateNewUser", New Object() {userName, password, eMail})(0),Long)
+    End Function
+    
+    Public Sub CreateNewUserAsync(ByVal userName As String, ByVal password As String, ByVal eMail As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("CreateNewUser", New Object() {userName, password, eMail}, AddressOf Me.OnCreateNewUserOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnCreateNewUserOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent CreateNewUserCompleted(Me, New CreateNewUserCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event CheckLogonCompleted As CheckLogonCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/CheckLogon")>  _
+    Public Function CheckLogon(ByVal userName As String, ByVal password As String) As Boolean
+        Return CType(Me.Invoke("CheckLogon", New Object() {userName, password})(0),Boolean)
+    End Function
+    
+    Public Sub CheckLogonAsync(ByVal userName As String, ByVal password As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("CheckLogon", New Object() {userName, password}, AddressOf Me.OnCheckLogonOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnCheckLogonOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent CheckLogonCompleted(Me, New CheckLogonCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event DeleteUserCompleted As DeleteUserCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/DeleteUser")>  _
+    Public Function DeleteUser(ByVal userName As String, ByVal password As String) As Long
+        Return CType(Me.Invoke("DeleteUser", New Object() {userName, password})(0),Long)
+    End Function
+    
+    Public Sub DeleteUserAsync(ByVal userName As String, ByVal password As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("DeleteUser", New Object() {userName, password}, AddressOf Me.OnDeleteUserOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnDeleteUserOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent DeleteUserCompleted(Me, New DeleteUserCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event GetServerVersionCompleted As GetServerVersionCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/GetServerVersion")>  _
+    Public Function GetServerVersion() As String
+        Return CType(Me.Invoke("GetServerVersion", New Object() {})(0),String)
+    End Function
+    
+    Public Sub GetServerVersionAsync(Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("GetServerVersion", New Object() {}, AddressOf Me.OnGetServerVersionOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetServerVersionOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent GetServerVersionCompleted(Me, New GetServerVersionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event RequestTimolListFileCompleted As RequestTimolListFileCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/RequestTimolListFile")>  _
+    Public Function RequestTimolListFile() As System.Data.DataSet
+        Return CType(Me.Invoke("RequestTimolListFile", New Object() {})(0),System.Data.DataSet)
+    End Function
+    
+    Public Sub RequestTimolListFileAsync(Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("RequestTimolListFile", New Object() {}, AddressOf Me.OnRequestTimolListFileOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnRequestTimolListFileOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent RequestTimolListFileCompleted(Me, New RequestTimolListFileCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event GetVersionInfoCompleted As GetVersionInfoCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/GetVersionInfo")>  _
+    Public Function GetVersionInfo(ByVal fileName As String) As String
+        Return CType(Me.Invoke("GetVersionInfo", New Object() {fileName})(0),String)
+    End Function
+    
+    Public Sub GetVersionInfoAsync(ByVal fileName As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("GetVersionInfo", New Object() {fileName}, AddressOf Me.OnGetVersionInfoOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetVersionInfoOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent GetVersionInfoCompleted(Me, New GetVersionInfoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event SendToClientSmallBinaryFileCompleted As SendToClientSmallBinaryFileCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/SendToClientSmallBinaryFile")>  _
+    Public Function SendToClientSmallBinaryFile(ByVal fileName As String) As Byte()
+        Return CType(Me.Invoke("SendToClientSmallBinaryFile", New Object() {fileName})(0),Byte())
+    End Function
+    
+    Public Sub SendToClientSmallBinaryFileAsync(ByVal fileName As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("SendToClientSmallBinaryFile", New Object() {fileName}, AddressOf Me.OnSendToClientSmallBinaryFileOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSendToClientSmallBinaryFileOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent SendToClientSmallBinaryFileCompleted(Me, New SendToClientSmallBinaryFileCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event CreateRoomCompleted As CreateRoomCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/CreateRoom")>  _
+    Public Function CreateRoom(ByVal roomName As String, ByVal userName As String) As Long
+        Return CType(Me.Invoke("CreateRoom", New Object() {roomName, userName})(0),Long)
+    End Function
+    
+    Public Sub CreateRoomAsync(ByVal roomName As String, ByVal userName As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("CreateRoom", New Object() {roomName, userName}, AddressOf Me.OnCreateRoomOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnCreateRoomOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent CreateRoomCompleted(Me, New CreateRoomCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event ListOfRoomsCompleted As ListOfRoomsCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/ListOfRooms")>  _
+    Public Function ListOfRooms() As System.Data.DataSet
+        Return CType(Me.Invoke("ListOfRooms", New Object() {})(0),System.Data.DataSet)
+    End Function
+    
+    Public Sub ListOfRoomsAsync(Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("ListOfRooms", New Object() {}, AddressOf Me.OnListOfRoomsOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnListOfRoomsOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent ListOfRoomsCompleted(Me, New ListOfRoomsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event ListOfRoomMebersCompleted As ListOfRoomMebersCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/ListOfRoomMebers")>  _
+    Public Function ListOfRoomMebers(ByVal roomID As Long) As System.Data.DataSet
+        Return CType(Me.Invoke("ListOfRoomMebers", New Object() {roomID})(0),System.Data.DataSet)
+    End Function
+    
+    Public Sub ListOfRoomMebersAsync(ByVal roomID As Long, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("ListOfRoomMebers", New Object() {roomID}, AddressOf Me.OnListOfRoomMebersOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnListOfRoomMebersOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent ListOfRoomMebersCompleted(Me, New ListOfRoomMebersCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event CreateHouseCompleted As CreateHouseCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/CreateHouse")>  _
+    Public Function CreateHouse(ByVal houseName As String, ByVal userName As String) As Long
+        Return CType(Me.Invoke("CreateHouse", New Object() {houseName, userName})(0),Long)
+    End Function
+    
+    Public Sub CreateHouseAsync(ByVal houseName As String, ByVal userName As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("CreateHouse", New Object() {houseName, userName}, AddressOf Me.OnCreateHouseOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnCreateHouseOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent CreateHouseCompleted(Me, New CreateHouseCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event ListOfHousesCompleted As ListOfHousesCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/ListOfHouses")>  _
+    Public Function ListOfHouses() As System.Data.DataSet
+        Return CType(Me.Invoke("ListOfHouses", New Object() {})(0),System.Data.DataSet)
+    End Function
+    
+    Public Sub ListOfHousesAsync(Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("ListOfHouses", New Object() {}, AddressOf Me.OnListOfHousesOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnListOfHousesOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent ListOfHousesCompleted(Me, New ListOfHousesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event GetHostAddressCompleted As GetHostAddressCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/GetHostAddress")>  _
+    Public Function GetHostAddress(ByVal hostName As String) As String
+        Return CType(Me.Invoke("GetHostAddress", New Object() {hostName})(0),String)
+    End Function
+    
+    Public Sub GetHostAddressAsync(ByVal hostName As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("GetHostAddress", New Object() {hostName}, AddressOf Me.OnGetHostAddressOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetHostAddressOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent GetHostAddressCompleted(Me, New GetHostAddressCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event GetHostNameCompleted As GetHostNameCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/GetHostName")>  _
+    Public Function GetHostName() As String
+        Return CType(Me.Invoke("GetHostName", New Object() {})(0),String)
+    End Function
+    
+    Public Sub GetHostNameAsync(Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("GetHostName", New Object() {}, AddressOf Me.OnGetHostNameOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetHostNameOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent GetHostNameCompleted(Me, New GetHostNameCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event GetChatServerIPCompleted As GetChatServerIPCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/GetChatServerIP")>  _
+    Public Function GetChatServerIP() As String
+        Return CType(Me.Invoke("GetChatServerIP", New Object() {})(0),String)
+    End Function
+    
+    Public Sub GetChatServerIPAsync(Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("GetChatServerIP", New Object() {}, AddressOf Me.OnGetChatServerIPOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetChatServerIPOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent GetChatServerIPCompleted(Me, New GetChatServerIPCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event GetChatServerPortCompleted As GetChatServerPortCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/GetChatServerPort")>  _
+    Public Function GetChatServerPort() As Long
+        Return CType(Me.Invoke("GetChatServerPort", New Object() {})(0),Long)
+    End Function
+    
+    Public Sub GetChatServerPortAsync(Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("GetChatServerPort", New Object() {}, AddressOf Me.OnGetChatServerPortOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetChatServerPortOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent GetChatServerPortCompleted(Me, New GetChatServerPortCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event WriteEventCompleted As WriteEventCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/WriteEvent")>  _
+    Public Sub WriteEvent(ByVal eventText As String)
+        Me.Invoke("WriteEvent", New Object() {eventText})
+    End Sub
+    
+    Public Sub WriteEventAsync(ByVal eventText As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("WriteEvent", New Object() {eventText}, AddressOf Me.OnWriteEventOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnWriteEventOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent WriteEventCompleted(Me, New AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event SendeMailCompleted As SendeMailCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/SendeMail")>  _
+    Public Sub SendeMail(ByVal toAddress As String, ByVal subject As String, ByVal body As String)
+        Me.Invoke("SendeMail", New Object() {toAddress, subject, body})
+    End Sub
+    
+    Public Sub SendeMailAsync(ByVal toAddress As String, ByVal subject As String, ByVal body As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("SendeMail", New Object() {toAddress, subject, body}, AddressOf Me.OnSendeMailOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSendeMailOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent SendeMailCompleted(Me, New AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event SelledorCheckCompleted As SelledorCheckCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/SelledorCheck")>  _
+    Public Function SelledorCheck(ByVal selledor As String) As String
+        Return CType(Me.Invoke("SelledorCheck", New Object() {selledor})(0),String)
+    End Function
+    
+    Public Sub SelledorCheckAsync(ByVal selledor As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("SelledorCheck", New Object() {selledor}, AddressOf Me.OnSelledorCheckOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSelledorCheckOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent SelledorCheckCompleted(Me, New SelledorCheckCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+    
+    Public Event UnLockKeyCompleted As UnLockKeyCompletedEventHandler
+    
+    <SoapDocumentMethodAttribute("http://tempuri.org/UnLockKey")>  _
+    Public Function UnLockKey(ByVal key As String) As String
+        Return CType(Me.Invoke("UnLockKey", New Object() {key})(0),String)
+    End Function
+    
+    Public Sub UnLockKeyAsync(ByVal key As String, Optional ByVal userState As Object = Nothing)
+        Me.InvokeAsync("UnLockKey", New Object() {key}, AddressOf Me.OnUnLockKeyOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnUnLockKeyOperationCompleted(ByVal arg As Object)
+        Dim invokeArgs As InvokeCompletedEventArgs = CType(arg,InvokeCompletedEventArgs)
+        RaiseEvent UnLockKeyCompleted(Me, New UnLockKeyCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    End Sub
+End Class
+
 ''' <summary>
 ''' A handler for this delegate runs once per asynchronous CheckLogon call that completes,
 ''' whether it succeeded, failed or was cancelled. The outcome is carried only in e, so the
