@@ -3,9 +3,6 @@ Public Class AccountsTests
     Public Sub CreatesChecksAndDeletesUsers()
         Using server As New StandIn()
             Dim service As Service = server.Service
-            AddHandler service.CreateNewUserCompleted, AddressOf server.Add
-            AddHandler service.CheckLogonCompleted, AddressOf server.Add
-            AddHandler service.DeleteUserCompleted, AddressOf server.Add
             Dim create As Func(Of String, String, Long) = Function(name, password)
                                                               service.CreateNewUserAsync(name, password, name & "@localhost")
                                                               Return server.Take(Of CreateNewUserCompletedEventArgs)().Result

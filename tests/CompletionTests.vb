@@ -5,7 +5,7 @@ Public Class CompletionTests
     Public Sub CallToAServerThatIsDownCompletesWithTheError()
         Using server As New StandIn()
             Dim service As New Service() With {.Url = "http://localhost:" & StandIn.FreePort() & "/Service.asmx"}
-            AddHandler service.CheckLogonCompleted, AddressOf server.Add
+            server.Listen(service)
             Dim state As New Object()
             service.CheckLogonAsync("ann", "secret", state)
             Dim e As CheckLogonCompletedEventArgs = server.Take(Of CheckLogonCompletedEventArgs)()

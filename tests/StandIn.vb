@@ -13,6 +13,14 @@ Public NotInheritable Class StandIn
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "aoesvr.exe")
         Server = Process.Start(New ProcessStartInfo("mono", """" & exe & """ http://localhost:" & Port & "/ """ & Folder & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Server.StandardOutput.ReadLine()
+        Listen(Service)
+    End Sub
+
+    ' Adds a handler to each XCompleted event of service: Take returns their arguments in the order they came.
+    Public Sub Listen(ByVal service As Service)
+        For Each completed As EventInfo In GetType(Service).GetEvents(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            completed.AddEventHandler(service, [Delegate].CreateDelegate(completed.EventHandlerType, Me, GetType(StandIn).GetMethod("Add")))
+        Next
     End Sub
 
     Public Shared Function FreePort() As Integer
@@ -22,7 +30,6 @@ Public NotInheritable Class StandIn
         probe.Stop()
     End Function
 
-    ' A handler for any XCompleted event: Take returns the arguments in the order they came.
     Public Sub Add(ByVal sender As Object, ByVal e As EventArgs)
         Completed.Add(e)
     End Sub
