@@ -22,7 +22,7 @@ Module Program
 
     ' Prints the call's result, or the message of its error when it failed.
     Private Sub Show(ByVal e As ComponentModel.AsyncCompletedEventArgs, ByVal result As Func(Of String))
-        Console.WriteLine(If(e.Error Is Nothing, result(), "Error: " & e.Error.Message))
+        Console.WriteLine(If(e.Error Is Nothing, result(), "Call failed: " & e.Error.Message))
         Completed.Set()
     End Sub
 End Module
