@@ -1,5 +1,3 @@
-Imports System.Web.Services.Protocols
-
 Public Class UpdateFilesTests
     <Fact>
     Public Sub ListsVersionsAndSendsTheFilesOfItsFolder()
